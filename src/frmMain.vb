@@ -12,7 +12,7 @@ Public Class frmMain
 #Region " Подпрограммы И функции "
 
     Private Function GetINIPath() As String
-        Return Path.GetFullPath((Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), IniRelativePath)))
+        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), IniRelativePath))
     End Function
 
     Private Sub cmdExit_Click(sender As System.Object, e As System.EventArgs) Handles cmdExit.Click
