@@ -129,10 +129,10 @@ Public Class frmMain
                 fs.SetLength(0)
 
                 ' Encoding.Default is the system's ANSI code page.
-                Using sr As New StreamWriter(fs, System.Text.Encoding.Default)
+                Using sw As New StreamWriter(fs, System.Text.Encoding.Default)
                     ' WriteLine puts a line break between the header and the tail.
-                    sr.WriteLine(GetHeader())
-                    sr.Write(My.Resources.HudShift_tail)
+                    sw.WriteLine(GetHeader())
+                    sw.Write(My.Resources.HudShift_tail)
                 End Using
             End Using
         Catch ex As Exception
